@@ -81,6 +81,7 @@ Public Class f_kviz
             'otevrena
             Panel.BackColor = Color.GreenYellow
             lblVysledek.Text = "SPRÁVNĚ"
+            lblSpravnaOdpoved.Visible = True
             dsKviz.Tables(0).Rows(bsKviz.Position)("OK") = True
         End If
 
