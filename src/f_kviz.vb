@@ -38,6 +38,7 @@ Public Class f_kviz
         dsKviz.RemotingFormat = SerializationFormat.Binary
         dsKviz = DirectCast( _
             f.Deserialize(s), System.Data.DataSet)
+        s.Close()
 
         bsKviz.DataSource = dsKviz
         bsKviz.DataMember = dsKviz.Tables(0).TableName.ToString
@@ -56,6 +57,12 @@ Public Class f_kviz
 
         lblCisloOtazky.Text = "Otázka číslo " + (bsKviz.Position + 1).ToString.Trim + "/" + bsKviz.Count.ToString.Trim
 
+        If CBool(dsKviz.Tables(0).Rows(bsKviz.Position)("OBR")) = True Then
+            'obrazek
+            Dim ms As New MemoryStream(CType(dsKviz.Tables(0).Rows(bsKviz.Position)("OBRAZEK"), Byte()))
+            pb.Image = Image.FromStream(ms)
+            pb.Visible = True
+        End If
 
     End Sub
 
@@ -169,7 +176,7 @@ Public Class f_kviz
 
         Dim ds As New DataSet
 
-        Dim cs As String = "SERVER=db.example\SQL2005;DATABASE=MUZEUM;USER=SA;PWD=<password>"
+        Dim cs As String = System.Configuration.ConfigurationManager.ConnectionStrings("MUZEUM").ConnectionString
         Dim Sql As String = "SELECT * FROM KVIZ"
 
         Dim conn As New SqlConnection(cs)
@@ -190,6 +197,7 @@ Public Class f_kviz
         Dim s As Stream = _
         New FileStream(FileName, FileMode.Create)
         f.Serialize(s, ds)
+        s.Close()
 
     End Sub
 
@@ -202,6 +210,7 @@ Public Class f_kviz
             New FileStream(FileName, FileMode.Open)
         ds = DirectCast( _
             f.Deserialize(s), System.Data.DataSet)
+        s.Close()
         Return ds
 
     End Function

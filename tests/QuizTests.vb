@@ -25,6 +25,8 @@ Public Class QuizTests
         Assert.Equal("Kvíz z valašštiny", LastMessage)
         Assert.Equal("Otázka číslo 1/3", Text("lblCisloOtazky"))
         Assert.Equal({"Q1", "A1", "B1", "C1"}, {Text("lblOtazka"), Text("cmd1"), Text("cmd2"), Text("cmd3")})
+        'The form has let go of the quiz file.
+        File.Open("kviz.muz", FileMode.Open, FileAccess.Write).Close()
     End Sub
 
     <Fact>
@@ -109,9 +111,11 @@ Public Class QuizTests
     End Sub
 
     <Fact>
-    Public Sub ReadBinary_ReturnsTheFilesRows()
-        Dim file As String = WriteQuiz()
+    Public Sub WriteBinaryThenReadBinary_KeepTheRows()
+        Dim file As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         form = New f_kviz
+        form.GetType().GetMethod("WriteBinary", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(form, {file, QuizData()})
         Dim t As DataTable = form.ReadBinary(file).Tables(0)
         Assert.Equal(3, t.Rows.Count)
         Assert.Equal("Q2", t.Rows(1)("OTAZKA"))
