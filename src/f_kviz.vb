@@ -22,7 +22,7 @@ Public Class f_kviz
         End If
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub f_kviz_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         MsgBox("V následujícím kvízu z valašštiny Vám bude položeno celkem 20 otázek." + ControlChars.NewLine + _
                "Vašim úkolem je, pokud možno, na všechny otázky správně odpovědět." + ControlChars.NewLine + _
