@@ -41,7 +41,7 @@ Public Class f_kviz
         s.Close()
 
         bsKviz.DataSource = dsKviz
-        bsKviz.DataMember = dsKviz.Tables(0).TableName.ToString
+        bsKviz.DataMember = dsKviz.Tables(0).TableName
 
         lblOtazka.DataBindings.Add("Text", bsKviz, "OTAZKA")
         cmd1.DataBindings.Add("Text", bsKviz, "ODP1")
@@ -68,7 +68,7 @@ Public Class f_kviz
 
     Private Sub Odpoved(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim btn As Button = CType(sender, Button)
-        Dim nOdp As Integer = btn.Name.ToString.Substring(btn.Name.Length - 1, 1)
+        Dim nOdp As Integer = btn.Name.Substring(btn.Name.Length - 1, 1)
 
         If Not CInt(dsKviz.Tables(0).Rows(bsKviz.Position)("SPRAODP")) = Nothing Then
             If nOdp <> CInt(dsKviz.Tables(0).Rows(bsKviz.Position)("SPRAODP")) Then
